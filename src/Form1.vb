@@ -75,6 +75,8 @@ Public Class Form1
   
 
     Private Sub Form1_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
+        ' Lets the form's first paint happen first, or it wipes the graph drawn below.
+        Application.DoEvents()
         drawfunc1()
     End Sub
 

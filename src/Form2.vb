@@ -208,11 +208,11 @@ Public Class Form2
             gra.DrawString("x", New Font("Arial", 10), Brushes.Black, functionvalues.wx - 20, functionvalues.wy1 - 15)
 
             For i = 0 To functionvalues.fgfs - 1
-                ' Maps a sample to pixels, with 200 being half of the 400-pixel PictureBox.
-                ' Example: dwX=200, zoomout=1, fx=100 gives 100*1*200/200+200 = 300, three
-                ' quarters of the way across.
-                functionvalues.bfx(i) = (functionvalues.fx(i) * functionvalues.zoomout * 200 / dwX) + functionvalues.wx1
-                functionvalues.bfy(i) = (functionvalues.fy(i) * functionvalues.zoomout * 200 / dwY) + functionvalues.wy1
+                ' Maps a sample to pixels, with wx1 and wy1 being half of the PictureBox, so dwX
+                ' reaches its edge. Example: width 400, dwX=200, zoomout=1, fx=100 gives
+                ' 100*1*200/200+200 = 300, three quarters of the way across.
+                functionvalues.bfx(i) = (functionvalues.fx(i) * functionvalues.zoomout * functionvalues.wx1 / dwX) + functionvalues.wx1
+                functionvalues.bfy(i) = (functionvalues.fy(i) * functionvalues.zoomout * functionvalues.wy1 / dwY) + functionvalues.wy1
             Next
             ' Translate first, then flip, so a point (x, y) lands at (x, wy-y) and larger y values
             ' go up. Example: bfy=300 is drawn 100 pixels from the top.
@@ -290,8 +290,8 @@ Public Class Form2
         gg.DrawString("x", New Font("Arial", 10), Brushes.Black, functionvalues.wx - 20 + xx, functionvalues.wy1 - 15 + yy)
 
         For iii = 0 To functionvalues.fgfs - 1
-            ' Printing scales by wx1 instead of 200, so dwX reaches the right edge of the printed
-            ' grid.
+            ' Printing scales by wx1 as the screen does, so dwX reaches the right edge of the
+            ' printed grid.
             functionvalues.bfx(iii) = (functionvalues.fx(iii) * functionvalues.zoomout * functionvalues.wx1 / dwX) + functionvalues.wx1
             functionvalues.bfy(iii) = (functionvalues.fy(iii) * functionvalues.zoomout * functionvalues.wy1 / dwY) + functionvalues.wy1
 
@@ -304,9 +304,7 @@ Public Class Form2
             If functionvalues.fy(jjj) <= Val(TextBox2.Text * 2) And functionvalues.fy(jjj) >= -Val(TextBox2.Text * 2) Then
                 If functionvalues.fx(jjj) <= Val(tbx2.Text) And functionvalues.fx(jjj) >= Val(tbx1.Text) Then
 
-                    ' Here the test is strict, so flat runs where neighbouring y values are equal
-                    ' are skipped too, unlike the screen drawing, which uses >= 0.
-                    If (functionvalues.fy(jjj + 1) - functionvalues.fy(jjj)) * (functionvalues.fy(jjj) - functionvalues.fy(jjj - 1)) > 0.0 Then
+                    If (functionvalues.fy(jjj + 1) - functionvalues.fy(jjj)) * (functionvalues.fy(jjj) - functionvalues.fy(jjj - 1)) >= 0.0 Then
                         gg.DrawLine(functionvalues.myPen1, functionvalues.bfx(jjj), functionvalues.bfy(jjj), functionvalues.bfx(jjj + 1), functionvalues.bfy(jjj + 1))
                     End If
                 End If
@@ -340,7 +338,7 @@ Public Class Form2
     ''' </summary>
     Private Sub tbx1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbx1.TextChanged
         Dim start, fin, newstart As Integer
-        Dim default_str As String = Nothing
+        Dim default_str As String = ""
         Dim erase_flag As Boolean = False
         'カーソル位置の取得
         fin = sender.TextLength
@@ -385,7 +383,7 @@ Public Class Form2
     ''' </summary>
     Private Sub tbx2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbx2.TextChanged
         Dim start, fin, newstart As Integer
-        Dim default_str As String = Nothing
+        Dim default_str As String = ""
         Dim erase_flag As Boolean = False
         'カーソル位置の取得
         fin = sender.TextLength
@@ -534,9 +532,9 @@ Public Class Form2
 
             For fs = 0 To functionvalues.fgfs
                 b = Val(tbx1.Text) + (a * fs)
-                ' Every x in the text is replaced by the number, so x must appear only as the
-                ' variable.
-                fx = tbfunc.Text.Replace("x", b)
+                ' Every x in the text is replaced by the number in parentheses, so that x^2 at
+                ' a negative x squares the sign too; x must appear only as the variable.
+                fx = tbfunc.Text.Replace("x", "(" & b & ")")
                 functionvalues.fx(i) = b
                 functionvalues.fy(i) = test.Eval(fx)  '数式入力
                 i = 1 + i
@@ -555,8 +553,8 @@ Public Class Form2
             For fs = 0 To functionvalues.fgfs
                 b = Val(tbt1.Text) + (a * fs)
                 ' Both formulas take the same t, so each sample is one point (X(t), Y(t)).
-                fx = tbtxfunc.Text.Replace("t", b)
-                fy = tbty.Text.Replace("t", b)
+                fx = tbtxfunc.Text.Replace("t", "(" & b & ")")
+                fy = tbty.Text.Replace("t", "(" & b & ")")
                 functionvalues.fx(i) = test.Eval(fx) '数式入力
                 functionvalues.fy(i) = test.Eval(fy) '数式入力
                 i = 1 + i

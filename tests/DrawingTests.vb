@@ -1,0 +1,181 @@
+''' <summary>Drawing with 製図, zoom, クリア, the readout, the range boxes and Form1.</summary>
+Public Class DrawingTests
+    ''' <summary>Main window on the 一般形関数 tab with formula f and the default ranges, drawn.</summary>
+    Friend Shared Function Drawn(ByVal f As String) As Form2
+        Dim form As Form2 = UI.Main()
+        form.functap1.SelectedTab = form.TabPage1
+        form.tbfunc.Text = f
+        form.tbx1.Text = "-200"
+        form.tbx2.Text = "200"
+        form.TextBox1.Text = "200"
+        form.TextBox2.Text = "200"
+        functionvalues.zoomout = 1
+        Array.Clear(functionvalues.fy, 0, functionvalues.fy.Length)
+        form.Button27.PerformClick()
+        Return form
+    End Function
+
+    <Fact>
+    Sub Draw_samples_formula_and_maps_to_half_the_box()
+        UI.Run(Sub()
+                   Dim form As Form2 = Drawn("x^2/100-50")
+                   Assert.Equal(-200, fx(0))
+                   Assert.Equal(350, fy(0), 9)
+                   Assert.Equal(-50, fy(200), 9)
+                   Assert.Equal(350, fy(fgfs), 9)
+                   Assert.Equal(form.PictureBox1.Width / 2, wx1, 3)
+                   Assert.Equal(wx1 * 1.5, bfx(300), 2)
+                   Assert.Equal(wy1 * 0.75, bfy(200), 2)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub Parametric_tab_samples_X_and_Y_of_t()
+        UI.Run(Sub()
+                   Dim form As Form2 = UI.Main()
+                   form.functap1.SelectedTab = form.TabPage2
+                   form.tbtxfunc.Text = "100*cos(t/50)"
+                   form.tbty.Text = "100*sin(t/50)"
+                   form.tbt1.Text = "-200"
+                   form.tbt2.Text = "200"
+                   form.Button27.PerformClick()
+                   Assert.Equal(100 * Math.Cos(-4), fx(0), 9)
+                   Assert.Equal(100 * Math.Sin(-4), fy(0), 9)
+                   Assert.Equal(100 * Math.Sin(4), fy(fgfs), 9)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub Zoom_buttons_and_wheel_double_and_halve()
+        UI.Run(Sub()
+                   Dim form As Form2 = Drawn("x")
+                   Dim plain As Single = bfx(300) - wx1
+                   form.Button29.PerformClick()
+                   Assert.Equal(2, zoomout)
+                   Assert.Equal(plain * 2, bfx(300) - wx1, 2)
+                   form.Button31.PerformClick()
+                   form.Button31.PerformClick()
+                   Assert.Equal(0.5, zoomout)
+                   UI.Raise(form, "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 0, 0, -120))
+                   Assert.Equal(1, zoomout)
+                   UI.Raise(form, "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 0, 0, 120))
+                   Assert.Equal(0.5, zoomout)
+                   Assert.Equal(plain / 2, bfx(300) - wx1, 2)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub Clear_restores_sample_formula_and_ranges()
+        UI.Run(Sub()
+                   Dim form As Form2 = Drawn("x")
+                   form.tbx1.Text = "-5"
+                   form.tbx2.Text = "5"
+                   form.TextBox2.Text = "10"
+                   form.Button28.PerformClick()
+                   Assert.Equal({"x^2-2*x+1", "-200", "200", "200"}, {form.tbfunc.Text, form.tbx1.Text, form.tbx2.Text, form.TextBox2.Text})
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub Readout_inverts_the_drawing_map()
+        UI.Run(Sub()
+                   Dim form As Form2 = Drawn("x")
+                   form.Button29.PerformClick()
+                   Dim box As PictureBox = form.PictureBox1
+                   UI.Raise(box, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, box.Width, 0, 0))
+                   Assert.Equal("X: 100", form.XLabel.Text)
+                   Assert.Equal("Y: 100", form.YLabel.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub Range_boxes_keep_only_a_number_as_typed()
+        UI.Run(Sub()
+                   Dim form As Form2 = UI.Main()
+                   For Each box In {form.tbx1, form.tbx2}
+                       For Each typed In {"-1.2.3|-1.23", "1-2|12", ".5|5", "-.5|-5", "a7b|7"}
+                           box.Text = ""
+                           For Each c As Char In typed.Split("|"c)(0)
+                               box.Select(box.TextLength, 0)
+                               box.SelectedText = c
+                           Next
+                           Assert.Equal(typed.Split("|"c)(1), box.Text)
+                       Next
+                   Next
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The formula is evaluated by VBScript's rules: fy(200) is the value at x = 0, or at t = 0
+    ''' on the parametric tab, where the x in Exp and Fix is not taken for the variable.
+    ''' </summary>
+    <Theory>
+    <InlineData("-2^2+x", -4)>
+    <InlineData("2*-3+x", -6)>
+    <InlineData("2^-1+x", 0.5)>
+    <InlineData("2^3^2+x", 64)>
+    <InlineData("x-1", -1)>
+    <InlineData("-x^2+1", 1)>
+    <InlineData("7\2+x", 3)>
+    <InlineData("2.5\1+x", 2)>
+    <InlineData("-7 MOD 3+x", -1)>
+    <InlineData("1+2*3^2-(4-1)/3+x", 18)>
+    <InlineData("ABS(-3)+sqr(16)+Int(-1.5)+Sgn(-4)+Round(2.5)+Round(1.25,1)+x", 7.2)>
+    <InlineData("atn(1)*4+cos(0)+log(1)+sin(0)+tan(0)+x", Math.PI + 1)>
+    <InlineData("1E-05*1E+05+x", 1)>
+    <InlineData("Exp(1)+fix(-1.5)+t", Math.E - 1)>
+    Sub Formula_follows_VBScript_rules(ByVal formula As String, ByVal atZero As Double)
+        UI.Run(Sub()
+                   Dim form As Form2 = Drawn(formula)
+                   If formula.EndsWith("t") Then
+                       form.functap1.SelectedTab = form.TabPage2
+                       form.tbtxfunc.Text = "t"
+                       form.tbty.Text = formula
+                       form.Button27.PerformClick()
+                   End If
+                   Assert.Equal(atZero, fy(200), 9)
+               End Sub)
+    End Sub
+
+    ''' <summary>What VBScript can't evaluate stops the drawing quietly at that sample.</summary>
+    <Theory>
+    <InlineData("x+")>
+    <InlineData("x+y")>
+    <InlineData("foo(x)")>
+    <InlineData("(x")>
+    <InlineData("x)")>
+    <InlineData("1/x")>
+    <InlineData("1\x")>
+    <InlineData("1 mod x")>
+    <InlineData("log(x)")>
+    <InlineData("sqr(x-1)")>
+    <InlineData("x^0.5")>
+    Sub Formula_that_cannot_be_evaluated_ends_drawing_quietly(ByVal formula As String)
+        UI.Run(Sub()
+                   Dim opened As Form = UI.Modal(Sub() Assert.Equal("oK", Drawn(formula).drawfunc()))
+                   Assert.Null(opened)
+                   Assert.Equal(0, fy(fgfs))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub Clicking_graph_opens_Form1_drawn_on_its_own_size()
+        UI.Run(Sub()
+                   Dim form As Form2 = Drawn("x/2")
+                   Dim view As Form = UI.Modal(Sub() UI.Raise(form.PictureBox1, "OnClick", EventArgs.Empty),
+                                               Sub(dialog)
+                                                   Dim enlarged As Form1 = dialog
+                                                   Assert.Equal(enlarged.PictureBox1.Width / 2, wx1, 3)
+                                                   Assert.Equal(wx1 * 1.5, bfx(300), 2)
+                                                   Assert.Equal(wy1 * 1.25, bfy(300), 2)
+                                                   enlarged.拡大２X倍ToolStripMenuItem.PerformClick()
+                                                   Assert.Equal(wx1 * 2, bfx(300), 2)
+                                                   UI.Raise(enlarged.PictureBox1, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, enlarged.PictureBox1.Width, 0, 0))
+                                                   Assert.Equal("X: 100", enlarged.xlabel.Text)
+                                                   enlarged.縮小２X倍ToolStripMenuItem.PerformClick()
+                                                   Assert.Equal(1, zoomout)
+                                               End Sub)
+                   Assert.IsType(Of Form1)(view)
+               End Sub)
+    End Sub
+End Class
