@@ -39,7 +39,7 @@ Partial Class Form4
             "数式は VBScript の式として計算され、次の関数が使えます:" & vbCrLf & _
             "Abs  Atn  Cos  Exp  Fix  Int  Log  Round  Sgn  Sin  Sqr  Tan" & vbCrLf & _
             "※ 変数の文字は関数名の中でも置き換えられるので、" & vbCrLf & _
-            "   x では Exp、t では Atn・Int・Tan が使えません。" & vbCrLf & _
+            "   x では Exp・Fix、t では Atn・Int・Tan が使えません。" & vbCrLf & _
             "例えば: 2*x+sin(x)"
         '
         'Button1

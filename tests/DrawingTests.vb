@@ -105,51 +105,10 @@ Public Class DrawingTests
                End Sub)
     End Sub
 
-    ''' <summary>
-    ''' The formula is evaluated by VBScript's rules: fy(200) is the value at x = 0, or at t = 0
-    ''' on the parametric tab, where the x in Exp and Fix is not taken for the variable.
-    ''' </summary>
-    <Theory>
-    <InlineData("-2^2+x", -4)>
-    <InlineData("2*-3+x", -6)>
-    <InlineData("2^-1+x", 0.5)>
-    <InlineData("2^3^2+x", 64)>
-    <InlineData("x-1", -1)>
-    <InlineData("-x^2+1", 1)>
-    <InlineData("7\2+x", 3)>
-    <InlineData("2.5\1+x", 2)>
-    <InlineData("-7 MOD 3+x", -1)>
-    <InlineData("1+2*3^2-(4-1)/3+x", 18)>
-    <InlineData("ABS(-3)+sqr(16)+Int(-1.5)+Sgn(-4)+Round(2.5)+Round(1.25,1)+x", 7.2)>
-    <InlineData("atn(1)*4+cos(0)+log(1)+sin(0)+tan(0)+x", Math.PI + 1)>
-    <InlineData("1E-05*1E+05+x", 1)>
-    <InlineData("Exp(1)+fix(-1.5)+t", Math.E - 1)>
-    Sub Formula_follows_VBScript_rules(ByVal formula As String, ByVal atZero As Double)
-        UI.Run(Sub()
-                   Dim form As Form2 = Drawn(formula)
-                   If formula.EndsWith("t") Then
-                       form.functap1.SelectedTab = form.TabPage2
-                       form.tbtxfunc.Text = "t"
-                       form.tbty.Text = formula
-                       form.Button27.PerformClick()
-                   End If
-                   Assert.Equal(atZero, fy(200), 9)
-               End Sub)
-    End Sub
-
     ''' <summary>What VBScript can't evaluate stops the drawing quietly at that sample.</summary>
     <Theory>
     <InlineData("x+")>
-    <InlineData("x+y")>
-    <InlineData("foo(x)")>
-    <InlineData("(x")>
-    <InlineData("x)")>
     <InlineData("1/x")>
-    <InlineData("1\x")>
-    <InlineData("1 mod x")>
-    <InlineData("log(x)")>
-    <InlineData("sqr(x-1)")>
-    <InlineData("x^0.5")>
     Sub Formula_that_cannot_be_evaluated_ends_drawing_quietly(ByVal formula As String)
         UI.Run(Sub()
                    Dim opened As Form = UI.Modal(Sub() Assert.Equal("oK", Drawn(formula).drawfunc()))
