@@ -1,71 +1,76 @@
 Public Class Form1
     Private Function drawfunc1() As String
 
-        ' Drawing done through CreateGraphics is not kept, so the whole graph is redrawn on every
-        ' resize and zoom.
-        PictureBox1.Refresh()
-        Dim g As Graphics
-        g = PictureBox1.CreateGraphics()
+        Try
+            ' Drawing done through CreateGraphics is not kept, so the whole graph is redrawn on every
+            ' resize and zoom.
+            PictureBox1.Refresh()
+            Dim g As Graphics
+            g = PictureBox1.CreateGraphics()
 
-        g.DrawString("現在" & zoomout & "X", New Font("Arial", 10), Brushes.Black, New PointF(0, 0))
+            g.DrawString("現在" & zoomout & "X", New Font("Arial", 10), Brushes.Black, New PointF(0, 0))
        
-        Form2.drawpoint()
-        dwy = Val(Form2.TextBox2.Text)
-        dwx = Val(Form2.TextBox1.Text)
-        g = PictureBox1.CreateGraphics()
-        wx = PictureBox1.Width
-        wy = PictureBox1.Height
-        wx1 = PictureBox1.Width / 2
-        wy1 = PictureBox1.Height / 2
-        g.DrawLine(myPen, 0, wy1, wx, wy1)
-        g.DrawLine(myPen, wx1, 0, wx1, wy)
-        Dim i As Integer
-        For i = 0 To 20
+            Form2.drawpoint()
+            dwy = Val(Form2.TextBox2.Text)
+            dwx = Val(Form2.TextBox1.Text)
+            g = PictureBox1.CreateGraphics()
+            wx = PictureBox1.Width
+            wy = PictureBox1.Height
+            wx1 = PictureBox1.Width / 2
+            wy1 = PictureBox1.Height / 2
+            g.DrawLine(myPen, 0, wy1, wx, wy1)
+            g.DrawLine(myPen, wx1, 0, wx1, wy)
+            Dim i As Integer
+            For i = 0 To 20
 
-            g.DrawLine(myPen, wx / 20 * i, 0, wx / 20 * i, wy)
-            g.DrawLine(myPen, 0, wy / 20 * i, wx, wy / 20 * i)
-            ' Labels run from -dwx/zoomout to +dwx/zoomout in 20 steps. For example, dwx 10 and
-            ' zoom 2 give -5 to 5 by 0.5.
-            g.DrawString(-dwx / zoomout + dwx / 10 * i / zoomout, New Font("Arial", 10), Brushes.Black, New PointF(wx / 20 * i - 10, wy1 - 5))
+                g.DrawLine(myPen, wx / 20 * i, 0, wx / 20 * i, wy)
+                g.DrawLine(myPen, 0, wy / 20 * i, wx, wy / 20 * i)
+                ' Labels run from -dwx/zoomout to +dwx/zoomout in 20 steps. For example, dwx 10 and
+                ' zoom 2 give -5 to 5 by 0.5.
+                g.DrawString(-dwx / zoomout + dwx / 10 * i / zoomout, New Font("Arial", 10), Brushes.Black, New PointF(wx / 20 * i - 10, wy1 - 5))
 
-            g.DrawString(dwy / zoomout - dwy / 10 * i / zoomout, New Font("Arial", 10), Brushes.Black, New PointF(wx1 - 10, wy / 20 * i - 5))
-        Next
-        g.DrawString("y", New Font("Arial", 10), Brushes.Black, New PointF(wx1, 0))
-        g.DrawString("x", New Font("Arial", 10), Brushes.Black, New PointF(wx - 20, wy1 - 15))
+                g.DrawString(dwy / zoomout - dwy / 10 * i / zoomout, New Font("Arial", 10), Brushes.Black, New PointF(wx1 - 10, wy / 20 * i - 5))
+            Next
+            g.DrawString("y", New Font("Arial", 10), Brushes.Black, New PointF(wx1, 0))
+            g.DrawString("x", New Font("Arial", 10), Brushes.Black, New PointF(wx - 20, wy1 - 15))
 
 
     
-        Dim j As Integer, k As Integer
+            Dim j As Integer, k As Integer
 
 
-        For j = 0 To fgfs - 1
+            For j = 0 To fgfs - 1
 
-            ' Maps graph units to pixels with the origin at the centre. For example, width 584,
-            ' dwx 10 and zoom 1 turn fx 5 into 5*292/10+292 = 438.
-            bfx(j) = fx(j) * zoomout * wx1 / dwx + wx1
-            bfy(j) = fy(j) * zoomout * wy1 / dwy + wy1
-
-
-        Next
+                ' Maps graph units to pixels with the origin at the centre. For example, width 584,
+                ' dwx 10 and zoom 1 turn fx 5 into 5*292/10+292 = 438.
+                bfx(j) = fx(j) * zoomout * wx1 / dwx + wx1
+                bfy(j) = fy(j) * zoomout * wy1 / dwy + wy1
 
 
-        ' Flip the y axis so graph y grows upward. This comes after the labels so their text is
-        ' not drawn mirrored.
-        g.TranslateTransform(0, wy)
-        g.ScaleTransform(1, -1)
+            Next
 
-        ' Stops at fgfs - 2 because each segment also reads point k + 1.
-        For k = 0 To fgfs - 2
-            If fy(k) <= Val(Form2.TextBox2.Text) And fy(k) >= -Val(Form2.TextBox2.Text) Then
-                If fx(k) <= Val(Form2.tbx2.Text) And fx(k) >= Val(Form2.tbx1.Text) Then
 
-                    g.DrawLine(myPen1, bfx(k), bfy(k), bfx(k + 1), bfy(k + 1))
+            ' Flip the y axis so graph y grows upward. This comes after the labels so their text is
+            ' not drawn mirrored.
+            g.TranslateTransform(0, wy)
+            g.ScaleTransform(1, -1)
 
+            ' Stops at fgfs - 2 because each segment also reads point k + 1.
+            For k = 0 To fgfs - 2
+                If fy(k) <= Val(Form2.TextBox2.Text) And fy(k) >= -Val(Form2.TextBox2.Text) Then
+                    If fx(k) <= Val(Form2.tbx2.Text) And fx(k) >= Val(Form2.tbx1.Text) Then
+
+                        g.DrawLine(myPen1, bfx(k), bfy(k), bfx(k + 1), bfy(k + 1))
+
+                    End If
                 End If
-            End If
 
 
-        Next
+            Next
+        Catch ex As Exception 'エラー処理
+            ' A formula that can't be evaluated ends the drawing here, as in Form2.drawfunc, which
+            ' shows the message when it draws.
+        End Try
 
 
         Return "ok"

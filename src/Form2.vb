@@ -5,8 +5,8 @@
 ''' map, draw must be kept.
 ''' </summary>
 Public Class Form2
-    Dim dwX As Integer = 0
-    Dim dwY As Integer = 0
+    Dim dwX As Double = 0
+    Dim dwY As Double = 0
     Dim screenImageWidth As Integer = 0
     Dim screenImageHeight As Integer = 0
     Dim zoomFactor As Double = 1
@@ -33,7 +33,7 @@ Public Class Form2
         End If
     End Sub
     Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If tbfunc.Focus = True Then
+        If tbfunc.Focused = True Then
             tbfunc.Text = func("+", tbfunc.Text) '+入力
         End If
         If tbtxfunc.Focused = True Then
@@ -44,79 +44,79 @@ Public Class Form2
         End If
     End Sub
     Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If tbfunc.Focus = True Then
+        If tbfunc.Focused = True Then
             tbfunc.Text = func("-", tbfunc.Text) 'ーを入力
         End If
-        If tbtxfunc.Focus = True Then
+        If tbtxfunc.Focused = True Then
             tbtxfunc.Text = func("-", tbtxfunc.Text) '-入力
         End If
-        If tbty.Focus = True Then
+        If tbty.Focused = True Then
             tbty.Text = func("-", tbty.Text) '-入力
         End If
     End Sub
     Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If tbfunc.Focus = True Then
+        If tbfunc.Focused = True Then
             tbfunc.Text = func("*", tbfunc.Text) '*入力
         End If
-        If tbtxfunc.Focus = True Then
+        If tbtxfunc.Focused = True Then
             tbtxfunc.Text = func("*", tbtxfunc.Text) '*入力
         End If
-        If tbty.Focus = True Then
+        If tbty.Focused = True Then
             tbty.Text = func("*", tbty.Text) '*入力
         End If
     End Sub
     Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If tbfunc.Focus = True Then
+        If tbfunc.Focused = True Then
             tbfunc.Text = func("/", tbfunc.Text) '/入力
         End If
-        If tbtxfunc.Focus = True Then
+        If tbtxfunc.Focused = True Then
             tbtxfunc.Text = func("/", tbtxfunc.Text) '/入力
         End If
-        If tbty.Focus = True Then
+        If tbty.Focused = True Then
             tbty.Text = func("/", tbty.Text) '/入力
         End If
     End Sub
     Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If tbfunc.Focus = True Then
+        If tbfunc.Focused = True Then
             tbfunc.Text = func("(", tbfunc.Text) '（入力
         End If
-        If tbtxfunc.Focus = True Then
+        If tbtxfunc.Focused = True Then
             tbtxfunc.Text = func("(", tbtxfunc.Text) '（入力
         End If
-        If tbty.Focus = True Then
+        If tbty.Focused = True Then
             tbty.Text = func("(", tbty.Text) '（入力
         End If
     End Sub
     Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If tbfunc.Focus = True Then
+        If tbfunc.Focused = True Then
             tbfunc.Text = func(")", tbfunc.Text) ') 入力
         End If
-        If tbtxfunc.Focus = True Then
+        If tbtxfunc.Focused = True Then
             tbtxfunc.Text = func(")", tbtxfunc.Text) '） 入力
         End If
-        If tbty.Focus = True Then
+        If tbty.Focused = True Then
             tbty.Text = func(")", tbty.Text) '） 入力
         End If
     End Sub
     Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If tbfunc.Focus = True Then
+        If tbfunc.Focused = True Then
             tbfunc.Text = func("^0.5", tbfunc.Text) '開平入力
         End If
-        If tbtxfunc.Focus = True Then
+        If tbtxfunc.Focused = True Then
             tbtxfunc.Text = func("^0.5", tbtxfunc.Text) '開平入力
         End If
-        If tbty.Focus = True Then
+        If tbty.Focused = True Then
             tbty.Text = func("^0.5", tbty.Text) '開平入力
         End If
     End Sub
     Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If tbfunc.Focus = True Then
+        If tbfunc.Focused = True Then
             tbfunc.Text = func("^", tbfunc.Text) '累乗入力
         End If
-        If tbtxfunc.Focus = True Then
+        If tbtxfunc.Focused = True Then
             tbtxfunc.Text = func("^", tbtxfunc.Text) '累乗入力
         End If
-        If tbty.Focus = True Then
+        If tbty.Focused = True Then
             tbty.Text = func("^", tbty.Text) '累乗入力
         End If
     End Sub
@@ -222,7 +222,8 @@ Public Class Form2
             ' above.
             For j = 1 To functionvalues.fgfs - 2
                 ' Only samples with |y| up to twice Ymax are drawn. The text is multiplied as a
-                ' number, so non-numeric text throws, and the Catch below ends the drawing.
+                ' number, so non-numeric text throws, and the Catch below ends the drawing with a
+                ' message.
                 If functionvalues.fy(j) <= Val(TextBox2.Text * 2) And functionvalues.fy(j) >= -Val(TextBox2.Text * 2) Then
                     If functionvalues.fx(j) <= Val(tbx2.Text) And functionvalues.fx(j) >= Val(tbx1.Text) Then
 
@@ -237,6 +238,7 @@ Public Class Form2
                 End If
             Next
         Catch ex As Exception 'エラー処理
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, My.Resources.version)
         End Try
         Return ("oK")
     End Function
@@ -255,62 +257,65 @@ Public Class Form2
         ' yy-50.
         Dim xx As Integer = 20
         Dim yy As Integer = 100
-        drawpoint()
+        Try
+            drawpoint()
 
 
-        ' The title is centred using an estimated width of 20 per character plus 50, not a
-        ' measured width.
-        e.Graphics.DrawString("f(x)=" + tbfunc.Text, New Font("Arial", 20), Brushes.Black, (PrintDocument1.DefaultPageSettings.PaperSize.Width / 2 - ((tbfunc.Text.Length * 20 + 50) / 2)), yy - 50)
+            ' The title is centred using an estimated width of 20 per character plus 50, not a
+            ' measured width.
+            e.Graphics.DrawString("f(x)=" + tbfunc.Text, New Font("Arial", 20), Brushes.Black, (PrintDocument1.DefaultPageSettings.PaperSize.Width / 2 - ((tbfunc.Text.Length * 20 + 50) / 2)), yy - 50)
 
-        gg = e.Graphics
-
-
-        ' Height is also taken from the paper width, so the printed grid is square. Example: a
-        ' width of 827 gives wx = wy = 787 and wx1 = 393.5.
-        functionvalues.wx = PrintDocument1.DefaultPageSettings.PaperSize.Width - 40
-        functionvalues.wy = PrintDocument1.DefaultPageSettings.PaperSize.Width - 40
-        functionvalues.wx1 = functionvalues.wx / 2
-        functionvalues.wy1 = functionvalues.wy / 2
-        gg.DrawLine(functionvalues.myPen, 0 + xx, functionvalues.wy1 + yy, functionvalues.wx + xx, functionvalues.wy1 + yy)
-        gg.DrawLine(functionvalues.myPen, functionvalues.wx1 + xx, 0 + yy, functionvalues.wx1 + xx, functionvalues.wy + yy)
-
-        gg.DrawLine(functionvalues.myPen, 0 + xx, 0 + yy, functionvalues.wx + xx, 0 + yy)
-        gg.DrawLine(functionvalues.myPen, 0 + xx, 0 + yy, 0 + xx, functionvalues.wy + yy)
+            gg = e.Graphics
 
 
-        For iii = 0 To 20
-            gg.DrawLine(functionvalues.myPen, functionvalues.wx / 20 * iii + xx, 0 + yy, functionvalues.wx / 20 * iii + xx, functionvalues.wy + yy)
-            gg.DrawLine(functionvalues.myPen, 0 + xx, functionvalues.wy / 20 * iii + yy, functionvalues.wx + xx, functionvalues.wy / 20 * iii + yy)
-            gg.DrawString(-dwX / functionvalues.zoomout + dwX / 10 * iii / functionvalues.zoomout, New Font("Arial", 8), Brushes.Black, functionvalues.wx / 20 * iii - 8 + xx, functionvalues.wy1 + yy - 4)
-            gg.DrawString(dwY / functionvalues.zoomout - dwY / 10 * iii / functionvalues.zoomout, New Font("Arial", 8), Brushes.Black, functionvalues.wx1 - 8 + xx, functionvalues.wy / 20 * iii + yy - 4)
+            ' Height is also taken from the paper width, so the printed grid is square. Example: a
+            ' width of 827 gives wx = wy = 787 and wx1 = 393.5.
+            functionvalues.wx = PrintDocument1.DefaultPageSettings.PaperSize.Width - 40
+            functionvalues.wy = PrintDocument1.DefaultPageSettings.PaperSize.Width - 40
+            functionvalues.wx1 = functionvalues.wx / 2
+            functionvalues.wy1 = functionvalues.wy / 2
+            gg.DrawLine(functionvalues.myPen, 0 + xx, functionvalues.wy1 + yy, functionvalues.wx + xx, functionvalues.wy1 + yy)
+            gg.DrawLine(functionvalues.myPen, functionvalues.wx1 + xx, 0 + yy, functionvalues.wx1 + xx, functionvalues.wy + yy)
 
-        Next
+            gg.DrawLine(functionvalues.myPen, 0 + xx, 0 + yy, functionvalues.wx + xx, 0 + yy)
+            gg.DrawLine(functionvalues.myPen, 0 + xx, 0 + yy, 0 + xx, functionvalues.wy + yy)
 
-        gg.DrawString("y", New Font("Arial", 10), Brushes.Black, functionvalues.wx1 + xx, 0 + yy)
-        gg.DrawString("x", New Font("Arial", 10), Brushes.Black, functionvalues.wx - 20 + xx, functionvalues.wy1 - 15 + yy)
 
-        For iii = 0 To functionvalues.fgfs - 1
-            ' Printing scales by wx1 as the screen does, so dwX reaches the right edge of the
-            ' printed grid.
-            functionvalues.bfx(iii) = (functionvalues.fx(iii) * functionvalues.zoomout * functionvalues.wx1 / dwX) + functionvalues.wx1
-            functionvalues.bfy(iii) = (functionvalues.fy(iii) * functionvalues.zoomout * functionvalues.wy1 / dwY) + functionvalues.wy1
+            For iii = 0 To 20
+                gg.DrawLine(functionvalues.myPen, functionvalues.wx / 20 * iii + xx, 0 + yy, functionvalues.wx / 20 * iii + xx, functionvalues.wy + yy)
+                gg.DrawLine(functionvalues.myPen, 0 + xx, functionvalues.wy / 20 * iii + yy, functionvalues.wx + xx, functionvalues.wy / 20 * iii + yy)
+                gg.DrawString(-dwX / functionvalues.zoomout + dwX / 10 * iii / functionvalues.zoomout, New Font("Arial", 8), Brushes.Black, functionvalues.wx / 20 * iii - 8 + xx, functionvalues.wy1 + yy - 4)
+                gg.DrawString(dwY / functionvalues.zoomout - dwY / 10 * iii / functionvalues.zoomout, New Font("Arial", 8), Brushes.Black, functionvalues.wx1 - 8 + xx, functionvalues.wy / 20 * iii + yy - 4)
 
-        Next
+            Next
 
-        ' The yy offset is added before the flip so the flipped curve keeps the top margin.
-        gg.TranslateTransform(0 + xx, functionvalues.wy + yy)
-        gg.ScaleTransform(1, -1)
-        For jjj = 1 To functionvalues.fgfs - 2
-            If functionvalues.fy(jjj) <= Val(TextBox2.Text * 2) And functionvalues.fy(jjj) >= -Val(TextBox2.Text * 2) Then
-                If functionvalues.fx(jjj) <= Val(tbx2.Text) And functionvalues.fx(jjj) >= Val(tbx1.Text) Then
+            gg.DrawString("y", New Font("Arial", 10), Brushes.Black, functionvalues.wx1 + xx, 0 + yy)
+            gg.DrawString("x", New Font("Arial", 10), Brushes.Black, functionvalues.wx - 20 + xx, functionvalues.wy1 - 15 + yy)
 
-                    If (functionvalues.fy(jjj + 1) - functionvalues.fy(jjj)) * (functionvalues.fy(jjj) - functionvalues.fy(jjj - 1)) >= 0.0 Then
-                        gg.DrawLine(functionvalues.myPen1, functionvalues.bfx(jjj), functionvalues.bfy(jjj), functionvalues.bfx(jjj + 1), functionvalues.bfy(jjj + 1))
+            For iii = 0 To functionvalues.fgfs - 1
+                ' Printing scales by wx1 as the screen does, so dwX reaches the right edge of the
+                ' printed grid.
+                functionvalues.bfx(iii) = (functionvalues.fx(iii) * functionvalues.zoomout * functionvalues.wx1 / dwX) + functionvalues.wx1
+                functionvalues.bfy(iii) = (functionvalues.fy(iii) * functionvalues.zoomout * functionvalues.wy1 / dwY) + functionvalues.wy1
+
+            Next
+
+            ' The yy offset is added before the flip so the flipped curve keeps the top margin.
+            gg.TranslateTransform(0 + xx, functionvalues.wy + yy)
+            gg.ScaleTransform(1, -1)
+            For jjj = 1 To functionvalues.fgfs - 2
+                If functionvalues.fy(jjj) <= Val(TextBox2.Text * 2) And functionvalues.fy(jjj) >= -Val(TextBox2.Text * 2) Then
+                    If functionvalues.fx(jjj) <= Val(tbx2.Text) And functionvalues.fx(jjj) >= Val(tbx1.Text) Then
+
+                        If (functionvalues.fy(jjj + 1) - functionvalues.fy(jjj)) * (functionvalues.fy(jjj) - functionvalues.fy(jjj - 1)) >= 0.0 Then
+                            gg.DrawLine(functionvalues.myPen1, functionvalues.bfx(jjj), functionvalues.bfy(jjj), functionvalues.bfx(jjj + 1), functionvalues.bfy(jjj + 1))
+                        End If
                     End If
                 End If
-            End If
-        Next
-
+            Next
+        Catch ex As Exception 'エラー処理
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, My.Resources.version)
+        End Try
 
     End Sub
 
@@ -332,7 +337,8 @@ Public Class Form2
 
     ''' <summary>
     ''' Keeps digits, a minus sign only in first position, and only the first period, and that
-    ''' period only after at least one digit. Each removed character moves the caret back one.
+    ''' period only after at least one digit. Each removed character before the caret moves it back
+    ''' one.
     ''' Example: "-1.2.3" becomes "-1.23". Assigning Text fires TextChanged again, but that second
     ''' pass removes nothing.
     ''' </summary>
@@ -358,7 +364,7 @@ Public Class Form2
                         default_str = default_str & sender.Text(start)
                     Else
                         'それ以外の文字はNG
-                        newstart -= 1
+                        If start < sender.SelectionStart Then newstart -= 1
                         erase_flag = True
                     End If
                 End If
@@ -368,7 +374,7 @@ Public Class Form2
                     default_str = default_str & sender.Text(start)
                 Else
                     '上記＋２回目以降のマイナスＮＧ
-                    newstart -= 1
+                    If start < sender.SelectionStart Then newstart -= 1
                     erase_flag = True
                 End If
             End If
@@ -403,7 +409,7 @@ Public Class Form2
                         default_str = default_str & sender.Text(start)
                     Else
                         'それ以外の文字はNG
-                        newstart -= 1
+                        If start < sender.SelectionStart Then newstart -= 1
                         erase_flag = True
                     End If
                 End If
@@ -413,7 +419,7 @@ Public Class Form2
                     default_str = default_str & sender.Text(start)
                 Else
                     '上記＋２回目以降のマイナスＮＧ
-                    newstart -= 1
+                    If start < sender.SelectionStart Then newstart -= 1
                     erase_flag = True
                 End If
             End If
@@ -445,7 +451,7 @@ Public Class Form2
                         default_str = default_str & sender.Text(start)
                     Else
                         'それ以外の文字はNG
-                        newstart -= 1
+                        If start < sender.SelectionStart Then newstart -= 1
                         erase_flag = True
                     End If
                 End If
@@ -455,7 +461,7 @@ Public Class Form2
                     default_str = default_str & sender.Text(start)
                 Else
                     '上記＋２回目以降のマイナスＮＧ
-                    newstart -= 1
+                    If start < sender.SelectionStart Then newstart -= 1
                     erase_flag = True
                 End If
             End If
@@ -519,7 +525,7 @@ Public Class Form2
         test.UseSafeSubset = True
         test.Language = "vbscript"
         Dim i As Integer
-        If TabPage1.Focus = True Then '媒介変数でない　場合は
+        If functap1.SelectedTab Is TabPage1 Then '媒介変数でない　場合は
 
             Dim a As Double
             Dim b As Double
@@ -541,7 +547,7 @@ Public Class Form2
             Next
 
         End If
-        If TabPage2.Focus = True Then '媒介変数である　場合は
+        If functap1.SelectedTab Is TabPage2 Then '媒介変数である　場合は
 
             Dim a As Double
             Dim b As Double
@@ -567,8 +573,10 @@ Public Class Form2
     End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        tbtxfunc.Text = func("t", tbtxfunc.Text) '変数入力T
-        If tbty.Focus = True Then
+        If tbtxfunc.Focused = True Then
+            tbtxfunc.Text = func("t", tbtxfunc.Text) '変数入力T
+        End If
+        If tbty.Focused = True Then
             tbty.Text = func("t", tbty.Text) '変数入力T
         End If
     End Sub

@@ -1,4 +1,4 @@
-''' <summary>Drawing with 製図, zoom, クリア, the readout, the range boxes and Form1.</summary>
+''' <summary>Drawing with 製図, zoom, クリア, the readout, the range boxes, the symbol buttons and Form1.</summary>
 Public Class DrawingTests
     ''' <summary>Main window on the 一般形関数 tab with formula f and the default ranges, drawn.</summary>
     Friend Shared Function Drawn(ByVal f As String) As Form2
@@ -101,19 +101,38 @@ Public Class DrawingTests
                            Next
                            Assert.Equal(typed.Split("|"c)(1), box.Text)
                        Next
+                       box.Text = "1.5"
+                       box.Select(0, 0)
+                       box.SelectedText = "."
+                       Assert.Equal(0, box.SelectionStart)
                    Next
                End Sub)
     End Sub
 
-    ''' <summary>What VBScript can't evaluate stops the drawing quietly at that sample.</summary>
+    ''' <summary>What VBScript can't evaluate stops the drawing at that sample, with a message.</summary>
     <Theory>
     <InlineData("x+")>
     <InlineData("1/x")>
-    Sub Formula_that_cannot_be_evaluated_ends_drawing_quietly(ByVal formula As String)
+    Sub Formula_that_cannot_be_evaluated_ends_drawing_with_message(ByVal formula As String)
         UI.Run(Sub()
-                   Dim opened As Form = UI.Modal(Sub() Assert.Equal("oK", Drawn(formula).drawfunc()))
-                   Assert.Null(opened)
+                   Dim opened As Form = UI.Modal(Sub() Drawn(formula))
+                   Assert.Equal(Global.functional_image.My.Resources.version, opened.Text)
                    Assert.Equal(0, fy(fgfs))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub Symbol_buttons_append_to_the_focused_formula_box_only()
+        UI.Run(Sub()
+                   Dim form As Form2 = UI.Main()
+                   form.functap1.SelectedTab = form.TabPage2
+                   form.tbtxfunc.Text = ""
+                   form.tbty.Text = ""
+                   form.tbty.Focus()
+                   For Each handler In {"Button19_Click", "Button20_Click", "Button1_Click"}
+                       GetType(Form2).GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, {form, EventArgs.Empty})
+                   Next
+                   Assert.Equal({"", "+-t"}, {form.tbtxfunc.Text, form.tbty.Text})
                End Sub)
     End Sub
 
@@ -135,6 +154,8 @@ Public Class DrawingTests
                                                    Assert.Equal(1, zoomout)
                                                End Sub)
                    Assert.IsType(Of Form1)(view)
+                   UI.Modal(Sub() Drawn("1/x"))
+                   Assert.IsType(Of Form1)(UI.Modal(Sub() UI.Raise(form.PictureBox1, "OnClick", EventArgs.Empty)))
                End Sub)
     End Sub
 End Class

@@ -2,9 +2,11 @@ Imports System.Drawing.Printing
 
 ''' <summary>Printing: the preview, the page's scale, flat runs, page setup.</summary>
 Public Class PrintingTests
-    ''' <summary>Draws f, then prints PrintDocument1 to a preview and returns its page.</summary>
-    Private Shared Function Printed(ByVal f As String) As Bitmap
-        Dim document As PrintDocument = DrawingTests.Drawn(f).PrintDocument1
+    ''' <summary>Draws f, sets Ymax, then prints PrintDocument1 to a preview and returns its page.</summary>
+    Private Shared Function Printed(ByVal f As String, Optional ByVal ymax As String = "200") As Bitmap
+        Dim form As Form2 = DrawingTests.Drawn(f)
+        form.TextBox2.Text = ymax
+        Dim document As PrintDocument = form.PrintDocument1
         Dim preview As New PreviewPrintController()
         Dim before As PrintController = document.PrintController
         document.PrintController = preview
@@ -19,9 +21,11 @@ Public Class PrintingTests
     Sub Print_menu_shows_preview_of_PrintDocument1()
         UI.Run(Sub()
                    Dim form As Form2 = DrawingTests.Drawn("x^2/100-50")
+                   form.tbfunc.Text = "50"
                    Dim dialog As Form = UI.Modal(Sub() form.印刷ToolStripMenuItem.PerformClick())
                    Assert.Same(form.PrintPreviewDialog1, dialog)
                    Assert.Same(form.PrintDocument1, form.PrintPreviewDialog1.Document)
+                   Assert.Equal(50, fy(0))
                End Sub)
     End Sub
 
@@ -51,6 +55,14 @@ Public Class PrintingTests
                        Next
                    Next
                    Assert.True(curve > 100, curve & " curve pixels")
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub Print_that_fails_shows_message_and_ends_the_page()
+        UI.Run(Sub()
+                   Dim message As Form = UI.Modal(Sub() Printed("x", ""))
+                   Assert.Equal(Global.functional_image.My.Resources.version, message.Text)
                End Sub)
     End Sub
 
