@@ -16,11 +16,7 @@ Public Class Form2
     ''' Appends a to the end of b, ignoring the caret position.
     ''' </summary>
     Function func(ByVal a As String, ByVal b As String) As String '関数入力
-        Dim hf As String
-        hf = b + a
-        hf = hf
-
-        Return hf
+        Return b + a
     End Function
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load '初期設定
         ' The zoom restarts at 1 each time this form loads.
