@@ -513,13 +513,13 @@ Public Class Form2
     End Sub
     Function drawpoint() As String
 
-        Dim test As Object
+        Dim script As Object
         ' The formula is evaluated as a VBScript expression through the ScriptControl COM class,
         ' so VBScript operators and functions apply. CreateObject throws if the class is not
         ' registered.
-        test = CreateObject("MSScriptControl.ScriptControl")
-        test.UseSafeSubset = True
-        test.Language = "vbscript"
+        script = CreateObject("MSScriptControl.ScriptControl")
+        script.UseSafeSubset = True
+        script.Language = "vbscript"
         Dim i As Integer
         If functap1.SelectedTab Is TabPage1 Then '媒介変数でない　場合は
 
@@ -538,7 +538,7 @@ Public Class Form2
                 ' a negative x squares the sign too; x must appear only as the variable.
                 fx = tbfunc.Text.Replace("x", "(" & b & ")")
                 functionvalues.fx(i) = b
-                functionvalues.fy(i) = test.Eval(fx)  '数式入力
+                functionvalues.fy(i) = script.Eval(fx)  '数式入力
                 i = 1 + i
             Next
 
@@ -557,14 +557,14 @@ Public Class Form2
                 ' Both formulas take the same t, so each sample is one point (X(t), Y(t)).
                 fx = tbtxfunc.Text.Replace("t", "(" & b & ")")
                 fy = tbty.Text.Replace("t", "(" & b & ")")
-                functionvalues.fx(i) = test.Eval(fx) '数式入力
-                functionvalues.fy(i) = test.Eval(fy) '数式入力
+                functionvalues.fx(i) = script.Eval(fx) '数式入力
+                functionvalues.fy(i) = script.Eval(fy) '数式入力
                 i = 1 + i
             Next
 
         End If
 
-        test = Nothing
+        script = Nothing
         Return ("ok")
     End Function
 
