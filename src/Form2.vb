@@ -473,9 +473,9 @@ Public Class Form2
 
         Dim savestr As String
         savestr = tbfunc.Text + ";" + tbx1.Text + ";" + tbx2.Text + ";" + TextBox2.Text
-        Dim aresult As String
+        Dim aresult As DialogResult
         aresult = SaveFileDialog1.ShowDialog()
-        If aresult = 1 Then
+        If aresult = DialogResult.OK Then
             My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, savestr, False)
         End If
 
@@ -483,9 +483,9 @@ Public Class Form2
 
     Private Sub 保存ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim openstr As String
-        Dim aresult As String
+        Dim aresult As DialogResult
         aresult = OpenFileDialog1.ShowDialog()
-        If aresult = 1 Then
+        If aresult = DialogResult.OK Then
             openstr = My.Computer.FileSystem.ReadAllText(OpenFileDialog1.FileName)
             tbfunc.Text = openstr.Split(";")(0)
             tbx1.Text = openstr.Split(";")(1)
